@@ -21,37 +21,37 @@ Public Class VoiceReadClass
 
         ' Relative paths resolve against the current working directory; a missing file leaves that
         ' player without a location.
-        soundName = "wave\lowBatt.wav"
+        soundName = "wave/lowBatt.wav"
         If IO.File.Exists(soundName) Then
             PlayerLowBatt.SoundLocation = soundName
             PlayerLowBatt.Load()
         End If
 
-        soundName = "wave\box.wav"
+        soundName = "wave/box.wav"
         If IO.File.Exists(soundName) Then
             PlayerBox.SoundLocation = soundName
             PlayerBox.Load()
         End If
 
-        soundName = "wave\stop.wav"
+        soundName = "wave/stop.wav"
         If IO.File.Exists(soundName) Then
             PlayerStop.SoundLocation = soundName
             PlayerStop.Load()
         End If
 
-        soundName = "wave\10min_to_go.wav"
+        soundName = "wave/10min_to_go.wav"
         If IO.File.Exists(soundName) Then
             Player10min.SoundLocation = soundName
             Player10min.Load()
         End If
 
-        soundName = "wave\5min_to_go.wav"
+        soundName = "wave/5min_to_go.wav"
         If IO.File.Exists(soundName) Then
             Player5min.SoundLocation = soundName
             Player5min.Load()
         End If
 
-        soundName = "wave\0.5min_to_go.wav"
+        soundName = "wave/0.5min_to_go.wav"
         If IO.File.Exists(soundName) Then
             Player30sec.SoundLocation = soundName
             Player30sec.Load()
@@ -148,14 +148,14 @@ Public Class VoiceReadClass
         _NowPlay = True
 
         ' Only the last digit of the whole seconds picks the clip, e.g. "23.45" gives "3" and
-        ' wave\<lang>\jihou_3byou_01.wav.
+        ' wave/<lang>/jihou_3byou_01.wav.
         wTime1 = pLapTime.Split(".")(0).Substring(Len(pLapTime.Split(".")(0)) - 1, 1)
-        wFileNameJihou = "wave\" & Lang & "\jihou_" & CInt(wTime1).ToString("0") & "byou_01.wav"
+        wFileNameJihou = "wave/" & Lang & "/jihou_" & CInt(wTime1).ToString("0") & "byou_01.wav"
 
         ' Only the first decimal digit picks the number clip, e.g. "23.45" gives "4" and
         ' num004_01.wav; later digits are not spoken.
         wTime2 = pLapTime.Split(".")(1).Substring(0, 1)
-        wFileNameNum = "wave\" & Lang & "\num" & CInt(wTime2).ToString("000") & "_01.wav"
+        wFileNameNum = "wave/" & Lang & "/num" & CInt(wTime2).ToString("000") & "_01.wav"
 
         If File.Exists(wFileNameJihou) And File.Exists(wFileNameNum) Then
 
