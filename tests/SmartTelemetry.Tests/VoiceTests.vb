@@ -1,0 +1,78 @@
+Imports System.Threading
+
+Public Class VoiceTests
+    Inherits WorkFolderTest
+
+    <Fact>
+    Public Sub NewLapInAutoModePlaysTheSecondsClipJoinedWithTheTenthsClip()
+        WriteClip("wave/1/jihou_3byou_01.wav", 3000)
+        WriteClip("wave/1/num004_01.wav", 2000)
+        LogRun("current", {23450, 4800, 760, 65, 315, 298})
+        Raise(OpenMainWindow().TimerUpdate, "OnTick")
+
+        Assert.Equal(5000, PlayedDataLength())
+    End Sub
+
+    <Fact>
+    Public Sub LowBatteryInAutoModePlaysTheLowBatteryClip()
+        WriteClip("wave/lowBatt.wav", 4000)
+        LogRun("current", {23450, 4800, 700, 65, 315, 298})
+        Raise(OpenMainWindow().TimerUpdate, "OnTick")
+
+        Assert.Equal(4000, PlayedDataLength())
+    End Sub
+
+    <Fact>
+    Public Sub CountdownsAreArmedOnTheFirstLapFromTheRunTargetLessThatLapAndNotAtTenSecondsOrLess()
+        Program.Settings.RunTimeTgt = 631
+        LogRun("current", {21000, 4800, 760, 65, 315, 298})
+        Dim form As Form1 = OpenMainWindow()
+
+        Raise(form.TimerUpdate, "OnTick")
+
+        Assert.False(form.Timer10min.Enabled)
+        Assert.True(form.Timer5min.Enabled)
+        Assert.Equal(310000, form.Timer5min.Interval)
+        Assert.True(form.Timer30sec.Enabled)
+        Assert.Equal(580000, form.Timer30sec.Interval)
+    End Sub
+
+    ''' <summary>A silent 8 kHz 16-bit mono PCM clip whose data chunk is dataLength bytes.</summary>
+    Private Shared Sub WriteClip(name As String, dataLength As Integer)
+        Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(name)))
+        Using writer As New BinaryWriter(File.Create(name))
+            writer.Write("RIFF".ToCharArray())
+            writer.Write(36 + dataLength)
+            writer.Write("WAVEfmt ".ToCharArray())
+            writer.Write(16)
+            writer.Write(1S) ' PCM
+            writer.Write(1S) ' mono
+            writer.Write(8000)
+            writer.Write(16000)
+            writer.Write(2S)
+            writer.Write(16S)
+            writer.Write("data".ToCharArray())
+            writer.Write(dataLength)
+            writer.Write(New Byte(dataLength - 1) {})
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The data length of what was played, which the sound device stand-in writes to played.wav.
+    ''' Mono's player keeps its device open, so the file is complete once the closed window's
+    ''' players are collected and the device is finalized.
+    ''' </summary>
+    Private Function PlayedDataLength() As Integer
+        Dispose()
+        For attempt As Integer = 1 To 100
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+            If File.Exists("played.wav") AndAlso New FileInfo("played.wav").Length > 44 Then
+                Dim played() As Byte = File.ReadAllBytes("played.wav")
+                If BitConverter.ToInt32(played, 40) = played.Length - 44 Then Return played.Length - 44
+            End If
+            Thread.Sleep(100)
+        Next
+        Return 0
+    End Function
+End Class
