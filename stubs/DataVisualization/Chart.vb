@@ -41,7 +41,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             For i As Integer = 0 To ChartAreas.Count - 1
                 Dim area As ChartArea = ChartAreas(i)
                 Dim plot As New RectangleF(TitleWidth, i * bandHeight + 4, ClientSize.Width - TitleWidth - 8, bandHeight - 8)
-                Using back As New SolidBrush(area.BackColor), titleBrush As New SolidBrush(area.AxisY.TitleForeColor), border As New Pen(area.AxisY.LineColor)
+                Using back As New SolidBrush(area.BackColor), border As New Pen(area.AxisY.LineColor),
+                      titleBrush As New SolidBrush(area.AxisY.TitleForeColor)
                     e.Graphics.FillRectangle(back, plot)
                     e.Graphics.DrawRectangle(border, plot.X, plot.Y, plot.Width, plot.Height)
                     e.Graphics.DrawString(area.AxisY.Title, Font, titleBrush, 4, plot.Top)

@@ -8,18 +8,16 @@ Public Class VoiceTests
         WriteClip("wave/1/jihou_3byou_01.wav", 3000)
         WriteClip("wave/1/num004_01.wav", 2000)
         LogRun("current", {23450, 4800, 760, 65, 315, 298})
-        Raise(OpenMainWindow().TimerUpdate, "OnTick")
 
-        Assert.Equal(5000, PlayedDataLength())
+        Assert.Equal(5000, DataLengthPlayedOnTick())
     End Sub
 
     <Fact>
     Public Sub LowBatteryInAutoModePlaysTheLowBatteryClip()
         WriteClip("wave/lowBatt.wav", 4000)
         LogRun("current", {23450, 4800, 700, 65, 315, 298})
-        Raise(OpenMainWindow().TimerUpdate, "OnTick")
 
-        Assert.Equal(4000, PlayedDataLength())
+        Assert.Equal(4000, DataLengthPlayedOnTick())
     End Sub
 
     <Fact>
@@ -37,7 +35,11 @@ Public Class VoiceTests
         Assert.Equal(580000, form.Timer30sec.Interval)
     End Sub
 
-    ''' <summary>A silent 8 kHz 16-bit mono PCM clip whose data chunk is dataLength bytes.</summary>
+    ''' <summary>
+    ''' A silent 8 kHz 16-bit mono PCM clip whose data chunk is dataLength bytes. At this rate Mono's
+    ''' player plays whole periods of 1000 bytes and drops a shorter rest, so the tests use whole
+    ''' thousands.
+    ''' </summary>
     Private Shared Sub WriteClip(name As String, dataLength As Integer)
         Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(name)))
         Using writer As New BinaryWriter(File.Create(name))
@@ -58,13 +60,25 @@ Public Class VoiceTests
     End Sub
 
     ''' <summary>
-    ''' The data length of what was played, which the sound device stand-in writes to played.wav.
-    ''' Mono's player keeps its device open, so the file is complete once the closed window's
-    ''' players are collected and the device is finalized.
+    ''' Opens the main window on a thread of its own, lets TimerUpdate tick once and closes the
+    ''' window, then returns the data length of what was played, which the sound device stand-in
+    ''' writes to played.wav. Mono's player keeps its device open, so the file is complete once the
+    ''' closed window's players are collected and the device is finalized. Idle pool threads may
+    ''' still hold the player they last ran until they run other work.
     ''' </summary>
-    Private Function PlayedDataLength() As Integer
-        Dispose()
+    Private Function DataLengthPlayedOnTick() As Integer
+        Dim window As New Thread(Sub()
+                                     Raise(OpenMainWindow().TimerUpdate, "OnTick")
+                                     Dispose()
+                                 End Sub)
+        window.Start()
+        window.Join()
         For attempt As Integer = 1 To 100
+            Dim poolRuns As New CountdownEvent(4)
+            For i As Integer = 1 To 4
+                ThreadPool.QueueUserWorkItem(Sub(state) poolRuns.Signal())
+            Next
+            poolRuns.Wait()
             GC.Collect()
             GC.WaitForPendingFinalizers()
             If File.Exists("played.wav") AndAlso New FileInfo("played.wav").Length > 44 Then
