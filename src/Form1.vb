@@ -696,10 +696,12 @@ Public Class Form1
 
     Private Sub Timer5min_Tick(sender As Object, e As EventArgs) Handles Timer5min.Tick
         Call VoiceRead.Read5mToGo(False)
+        Timer5min.Enabled = False
     End Sub
 
     Private Sub Timer30sec_Tick(sender As Object, e As EventArgs) Handles Timer30sec.Tick
         Call VoiceRead.Read30sToGo(False)
+        Timer30sec.Enabled = False
     End Sub
 
     Private Sub ButtonConfig_Click(sender As Object, e As EventArgs) Handles ButtonConfig.Click

@@ -55,6 +55,20 @@ Public Class LiveScreenTests
     End Sub
 
     <Fact>
+    Public Sub MissingDatabaseIsReportedAndTurnsAutoModeOff()
+        File.Delete("loggerData.db")
+        Dim form As Form1 = OpenMainWindow()
+        Dim message As String = Nothing
+        WhenMessageShown(Sub(text) message = text)
+
+        Raise(form.TimerUpdate, "OnTick")
+
+        Assert.Equal("DBファイルが見つかりません: loggerData.db", message)
+        Assert.False(form.CheckBoxAuto.Checked)
+        Assert.False(form.TimerUpdate.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub RunWithNoLapsBlanksTheBoxes()
         LogRun("earlier", {21500, 4800, 700, 65, 315, 298})
         Dim form As Form1 = OpenMainWindow()

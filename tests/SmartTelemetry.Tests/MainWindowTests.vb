@@ -44,4 +44,14 @@ Public Class MainWindowTests
         Assert.Equal(4, Program.Settings.RefLapNo)
         Assert.Equal(30000, form.TimerWatchDog.Interval)
     End Sub
+
+    <Fact>
+    Public Sub GetParamReadsTheValueOfAKeyInMParamAndEmptyForAnother()
+        Sql("insert into m_param values ('car', 'blue')")
+        Dim form As Form1 = OpenMainWindow()
+        form.OpenDB()
+
+        Assert.Equal("blue", form.GetParam("car"))
+        Assert.Equal("", form.GetParam("driver"))
+    End Sub
 End Class

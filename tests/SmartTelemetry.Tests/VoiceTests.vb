@@ -21,7 +21,7 @@ Public Class VoiceTests
     End Sub
 
     <Fact>
-    Public Sub CountdownsAreArmedOnTheFirstLapFromTheRunTargetLessThatLapAndNotAtTenSecondsOrLess()
+    Public Sub CountdownsAreArmedOnTheFirstLapFromTheRunTargetLessThatLapAndNotAtTenSecondsOrLessAndSpeakOnce()
         Program.Settings.RunTimeTgt = 631
         LogRun("current", {21000, 4800, 760, 65, 315, 298})
         Dim form As Form1 = OpenMainWindow()
@@ -33,6 +33,12 @@ Public Class VoiceTests
         Assert.Equal(310000, form.Timer5min.Interval)
         Assert.True(form.Timer30sec.Enabled)
         Assert.Equal(580000, form.Timer30sec.Interval)
+
+        Raise(form.Timer5min, "OnTick")
+        Raise(form.Timer30sec, "OnTick")
+
+        Assert.False(form.Timer5min.Enabled)
+        Assert.False(form.Timer30sec.Enabled)
     End Sub
 
     ''' <summary>
@@ -74,11 +80,7 @@ Public Class VoiceTests
         window.Start()
         window.Join()
         For attempt As Integer = 1 To 100
-            Dim poolRuns As New CountdownEvent(4)
-            For i As Integer = 1 To 4
-                ThreadPool.QueueUserWorkItem(Sub(state) poolRuns.Signal())
-            Next
-            poolRuns.Wait()
+            RunQueuedPoolWork()
             GC.Collect()
             GC.WaitForPendingFinalizers()
             If File.Exists("played.wav") AndAlso New FileInfo("played.wav").Length > 44 Then

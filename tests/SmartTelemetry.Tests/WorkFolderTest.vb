@@ -1,5 +1,6 @@
 Imports System.Data.SQLite
 Imports System.Reflection
+Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -16,8 +17,26 @@ Public MustInherit Class WorkFolderTest
         Program.Settings.Reset()
     End Sub
 
+    ''' <summary>
+    ''' Closes the main window. Sounds start on pool threads, a missing clip's beep one hop later,
+    ''' and each opens its played.wav in the folder that is current then; letting the queued pool
+    ''' work run keeps the test's sounds in its own folder.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Program.Forms.Form1 = Nothing
+        For round As Integer = 1 To 3
+            Thread.Sleep(50)
+            RunQueuedPoolWork()
+        Next
+    End Sub
+
+    ''' <summary>Returns once the pool work queued before the call has started.</summary>
+    Protected Shared Sub RunQueuedPoolWork()
+        Dim poolRuns As New CountdownEvent(4)
+        For i As Integer = 1 To 4
+            ThreadPool.QueueUserWorkItem(Sub(state) poolRuns.Signal())
+        Next
+        poolRuns.Wait()
     End Sub
 
     ''' <summary>The main window as MyApplication makes it, shown.</summary>
@@ -68,5 +87,24 @@ Public MustInherit Class WorkFolderTest
                       dialog.BeginInvoke(answer)
                   End Sub
         AddHandler dialog.Shown, handler
+    End Sub
+
+    ''' <summary>
+    ''' Runs answer with the text of the next message box once it is shown, then closes the box.
+    ''' Mono draws that text itself and keeps it in the box's msgbox_text field.
+    ''' </summary>
+    Protected Shared Sub WhenMessageShown(answer As Action(Of String))
+        Dim handler As EventHandler = Nothing
+        handler = Sub(sender, e)
+                      For Each box As Form In Application.OpenForms
+                          If box.Modal Then
+                              RemoveHandler Application.Idle, handler
+                              answer(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
+                              box.Close()
+                              Return
+                          End If
+                      Next
+                  End Sub
+        AddHandler Application.Idle, handler
     End Sub
 End Class
