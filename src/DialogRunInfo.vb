@@ -18,7 +18,7 @@ Public Class DialogRunInfo
     ''' </summary>
     Private Sub DialogRunInfo_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         TextBoxTitle.Focus()
-        TextBoxMemo.SelectAll()
+        TextBoxTitle.SelectAll()
     End Sub
 
 End Class

@@ -13,6 +13,7 @@ Public Class DialogRunList
         ' MultiSelect is off, so SelectedRows(0) is the one chosen row. Cell 0 holds its run
         ' number.
         RunNo = DataGridViewRunList.SelectedRows(0).Cells(0).Value
+        Me.Title = DataGridViewRunList.SelectedRows(0).Cells(2).Value
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

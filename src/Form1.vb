@@ -665,6 +665,7 @@ Public Class Form1
                 result = 0
             End If
             resultDt.Dispose()
+            sqlDa.Dispose()
         End If
         Return result
     End Function

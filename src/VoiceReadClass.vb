@@ -75,7 +75,7 @@ Public Class VoiceReadClass
     End Sub
 
     Public Sub ReadLapTime(ByVal pLapTime As Double)
-        PlaySound(pLapTime.ToString("0.00"))
+        PlaySound(pLapTime.ToString("0.00", Globalization.CultureInfo.InvariantCulture))
     End Sub
 
     Public Sub ReadLowBattery()
@@ -143,7 +143,7 @@ Public Class VoiceReadClass
         ' is the folder name under wave.
         Lang = My.Settings.timeReadLang.ToString()
 
-        If pLapTime = "0.000" Then Exit Sub
+        If pLapTime = "0.00" Then Exit Sub
 
         _NowPlay = True
 
@@ -197,8 +197,8 @@ Public Class VoiceReadClass
             LenAll = ms.Length
             'データチャンクのサイズ書き込み
             bw.Seek(4, SeekOrigin.Begin)
-            'ファイルの長さをセット
-            bw.Write(LenAll)
+            'RIFFチャンクのサイズ (ファイルの長さ - 8) をセット
+            bw.Write(LenAll - 8)
             ' The data chunk length must cover both clips, or playback stops after the first.
             ChunkDat = LenJ + LenN
             'sample dataチャンクの長さの位置

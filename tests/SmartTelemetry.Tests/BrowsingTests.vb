@@ -47,6 +47,7 @@ Public Class BrowsingTests
         Assert.Equal(New Object() {3L, 2L, 1L}, listed)
         Assert.False(form.CheckBoxAuto.Checked)
         Assert.Equal("1", form.TextBoxCurRun.Text)
+        Assert.Equal("first", Program.Forms.DialogRunList.Title)
         Assert.Equal("1L", form.TextBoxLaps.Text)
         Assert.Equal("10:31 first", form.TextBoxTitle.Text)
 

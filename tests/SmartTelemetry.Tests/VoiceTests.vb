@@ -13,6 +13,15 @@ Public Class VoiceTests
     End Sub
 
     <Fact>
+    Public Sub LapTimeIsSpokenWhereTheDecimalSeparatorIsAComma()
+        WriteClip("wave/1/jihou_3byou_01.wav", 3000)
+        WriteClip("wave/1/num004_01.wav", 2000)
+        LogRun("current", {23450, 4800, 760, 65, 315, 298})
+
+        Assert.Equal(5000, DataLengthPlayedOnTick("de-DE"))
+    End Sub
+
+    <Fact>
     Public Sub LowBatteryInAutoModePlaysTheLowBatteryClip()
         WriteClip("wave/lowBatt.wav", 4000)
         LogRun("current", {23450, 4800, 700, 65, 315, 298})
@@ -70,15 +79,23 @@ Public Class VoiceTests
     ''' window, then returns the data length of what was played, which the sound device stand-in
     ''' writes to played.wav. Mono's player keeps its device open, so the file is complete once the
     ''' closed window's players are collected and the device is finalized. Idle pool threads may
-    ''' still hold the player they last ran until they run other work.
+    ''' still hold the player they last ran until they run other work. The window thread runs under
+    ''' the given culture, the invariant one by default.
     ''' </summary>
-    Private Function DataLengthPlayedOnTick() As Integer
+    Private Function DataLengthPlayedOnTick(Optional culture As String = "") As Integer
+        Dim failure As Exception = Nothing
         Dim window As New Thread(Sub()
-                                     Raise(OpenMainWindow().TimerUpdate, "OnTick")
+                                     Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+                                     Try
+                                         Raise(OpenMainWindow().TimerUpdate, "OnTick")
+                                     Catch ex As Exception
+                                         failure = ex
+                                     End Try
                                      Dispose()
                                  End Sub)
         window.Start()
         window.Join()
+        If failure IsNot Nothing Then Throw failure
         For attempt As Integer = 1 To 100
             RunQueuedPoolWork()
             GC.Collect()
