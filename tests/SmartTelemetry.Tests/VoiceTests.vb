@@ -3,22 +3,15 @@ Imports System.Threading
 Public Class VoiceTests
     Inherits WorkFolderTest
 
-    <Fact>
-    Public Sub NewLapInAutoModePlaysTheSecondsClipJoinedWithTheTenthsClip()
+    <Theory>
+    <InlineData("")>
+    <InlineData("de-DE")>
+    Public Sub NewLapInAutoModePlaysTheSecondsClipJoinedWithTheTenthsClipAlsoWhereTheDecimalSeparatorIsAComma(culture As String)
         WriteClip("wave/1/jihou_3byou_01.wav", 3000)
         WriteClip("wave/1/num004_01.wav", 2000)
         LogRun("current", {23450, 4800, 760, 65, 315, 298})
 
-        Assert.Equal(5000, DataLengthPlayedOnTick())
-    End Sub
-
-    <Fact>
-    Public Sub LapTimeIsSpokenWhereTheDecimalSeparatorIsAComma()
-        WriteClip("wave/1/jihou_3byou_01.wav", 3000)
-        WriteClip("wave/1/num004_01.wav", 2000)
-        LogRun("current", {23450, 4800, 760, 65, 315, 298})
-
-        Assert.Equal(5000, DataLengthPlayedOnTick("de-DE"))
+        Assert.Equal(5000, DataLengthPlayedOnTick(culture))
     End Sub
 
     <Fact>
