@@ -586,7 +586,6 @@ Public Class Form1
     End Function
 
     Public Sub GetLogData(pRunNo As String, ByRef pLapDt As DataTable)
-        Dim result As String = ""
         If _connection.State = ConnectionState.Open Then
             Dim sqlDa As SQLiteDataAdapter
             Dim sqlst As String
@@ -608,7 +607,6 @@ Public Class Form1
     End Sub
 
     Public Sub GetRunInfo(pRunNo As String, ByRef pLapDt As DataTable)
-        Dim result As String = ""
         If _connection.State = ConnectionState.Open Then
             Dim sqlDa As SQLiteDataAdapter
             Dim sqlst As String
@@ -671,7 +669,6 @@ Public Class Form1
     End Function
 
     Public Sub GetRunList(ByRef pLapDt As DataTable)
-        Dim result As String = ""
         If _connection.State = ConnectionState.Open Then
             Dim sqlDa As SQLiteDataAdapter
             Dim sqlst As String
