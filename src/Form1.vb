@@ -606,7 +606,7 @@ Public Class Form1
         End If
     End Sub
 
-    Public Sub GetRunInfo(pRunNo As String, ByRef pLapDt As DataTable)
+    Public Sub GetRunInfo(pRunNo As String, ByRef pRunInfoDt As DataTable)
         If _connection.State = ConnectionState.Open Then
             Dim sqlDa As SQLiteDataAdapter
             Dim sqlst As String
@@ -616,8 +616,8 @@ Public Class Form1
             sqlDa = New SQLiteDataAdapter(sqlst, _connection)
             sqlDa.SelectCommand.Parameters.AddWithValue("@run_no", pRunNo)
 
-            pLapDt.Rows.Clear()
-            sqlDa.Fill(pLapDt)
+            pRunInfoDt.Rows.Clear()
+            sqlDa.Fill(pRunInfoDt)
 
             sqlDa.Dispose()
         End If
@@ -668,7 +668,7 @@ Public Class Form1
         Return result
     End Function
 
-    Public Sub GetRunList(ByRef pLapDt As DataTable)
+    Public Sub GetRunList(ByRef pRunListDt As DataTable)
         If _connection.State = ConnectionState.Open Then
             Dim sqlDa As SQLiteDataAdapter
             Dim sqlst As String
@@ -677,8 +677,8 @@ Public Class Form1
 
             sqlDa = New SQLiteDataAdapter(sqlst, _connection)
 
-            pLapDt.Rows.Clear()
-            sqlDa.Fill(pLapDt)
+            pRunListDt.Rows.Clear()
+            sqlDa.Fill(pRunListDt)
 
             sqlDa.Dispose()
         End If
